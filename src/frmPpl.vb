@@ -408,7 +408,8 @@ Public Class frmPpl
         '' on relève le fichier log le  plus récent
         'et on compare avec le mémorisé (datefPlusRecent et fcLogPlusRecent)
         '    '  on continue si le dosier log ou fichier log sont différents de ceux vérifiés précédememnt   
-        If dtf <> datefPlusRecent Or AI Then
+        ' With no log written since boot, fChemin stays "" and there is nothing to read.
+        If fChemin <> "" And (dtf <> datefPlusRecent Or AI) Then
 
             datefPlusRecent = dtf
             fcLogPlusRecent = fcLog
@@ -418,7 +419,8 @@ Public Class frmPpl
             '    'On crée un fichier provisoire . le dernier ligne ---> état du serveur
             Dim strLine() As String = System.IO.File.ReadAllLines(fffProv)
             Dim I As Integer = strLine.Length
-            ffLogLigne = strLine(I - 1)
+            ' A log just created may still be empty: ffLogLigne then stays "", an anomaly.
+            If I > 0 Then ffLogLigne = strLine(I - 1)
 
             ' The count passed with each literal equals that literal's length (33, 25 and 26).
             ' Changing one of these texts means changing its count too. Only the last line of the

@@ -45,6 +45,15 @@ Public Class TestsSurveillance
         Assert.EndsWith("Anomalie, peut-être connexion en cours", Rapport(f).Last())
         f.ControleCnx()
         Assert.EndsWith("Anomalie persistante, il est conseillé de relancer OpenVPN", Rapport(f).Last())
+
+        ' un log vide, juste créé, est une anomalie ; plus de log depuis le démarrage : rien à lire
+        Dim client As String = Path.Combine(DossierLog(f), "client.log")
+        File.WriteAllText(client, "")
+        f.ControleCnx()
+        Assert.EndsWith("Anomalie, peut-être connexion en cours", Rapport(f).Last())
+        File.SetLastWriteTime(client, #1/1/2000#)
+        f.ControleCnx()
+        Assert.Equal(6, Rapport(f).Length)
     End Sub
 
     <Fact>
