@@ -565,11 +565,12 @@ Public Class frmPpl
     End Function
     ''' <summary>
     ''' Estimates boot time as now minus the milliseconds since system start. For example, a
-    ''' TickCount of 3,600,000 places it one hour earlier.
+    ''' TickCount of 3,600,000 places it one hour earlier. TickCount is read as unsigned, so it
+    ''' stays right after it turns negative (about 24.9 days), up to about 49.7 days.
     ''' </summary>
     Public Function DateReboot() As Date
         ' fonctionne aussi si la mise en veille profonde
-        Return Now.AddMilliseconds(-Environment.TickCount)
+        Return Now.AddMilliseconds(-(Environment.TickCount And &HFFFFFFFFL))
     End Function
     Public Sub KillProcess(ByVal ProcessName As String)
         ''   ProcessName __-> fichier exe avec chemin complet
