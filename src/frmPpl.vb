@@ -235,10 +235,12 @@ Public Class frmPpl
     End Sub
 
     Private Sub frmPpl_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing only hides the window to the tray. The End statements are the only way out of
-        ' the application.
-        e.Cancel = True
-        btMasquer.PerformClick()
+        ' Closing only hides the window to the tray, except when Windows ends the session. The End
+        ' statements are otherwise the only way out of the application.
+        If e.CloseReason <> CloseReason.WindowsShutDown Then
+            e.Cancel = True
+            btMasquer.PerformClick()
+        End If
 
     End Sub
 
