@@ -578,14 +578,14 @@ Public Class frmPpl
         ''   ProcessName __-> fichier exe avec chemin complet
         ' Termine un processus même interdit aux utilisateurs
         Dim Nf As String = Ucc.ExtrNomFichier("FE", ProcessName)
-        Dim objWMIService, Process_FVozeur
+        Dim objWMIService, objProcess
         objWMIService = GetObject("winmgmts:root\cimv2")
         ' Backslashes and double quotes are escaped for the WQL string. Every process with this
         ' file name is terminated, whatever folder it was started from.
         Dim requete As String = "select * from win32_process where name=""" & Nf.Replace("\", "\\").Replace("""", "\""") & """"
-        For Each Process_FVozeur In objWMIService.ExecQuery(requete)
-            Process_FVozeur.Terminate()
-        Next Process_FVozeur
+        For Each objProcess In objWMIService.ExecQuery(requete)
+            objProcess.Terminate()
+        Next objProcess
     End Sub
 #End Region
 
