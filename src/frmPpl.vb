@@ -220,13 +220,13 @@ Public Class frmPpl
         ' (-1). Monitoring then starts on the 13th tick.
         If tempo1Sec > 1 Then
             lblMessage.Text = "Cette application va se lancer dans " & tempo1Sec & " secondes"
-            tempo1Sec += -1
+            tempo1Sec -= 1
         ElseIf tempo1Sec > -1 Then
             lblMessage.Text = "Cette application va se lancer dans " & tempo1Sec & " seconde"
-            tempo1Sec += -1
+            tempo1Sec -= 1
         ElseIf tempo1Sec > -2 Then
             lblMessage.Text = "Application lancée"
-            tempo1Sec += -1
+            tempo1Sec -= 1
         Else
             Timer1.Stop()
             LancerControleCnx()
