@@ -367,7 +367,7 @@ Public Class frmPpl
                 infoMsg("Surveillance en place")
                 ' dt is still the Date default only when no .log file was written after boot. That
                 ' case is treated as disconnected.
-                If dt = #12:00:00 AM# Then
+                If dt = Date.MinValue Then
                     infoMsg("OpenVPN est déconnecté")
                     'on éteint les précédents processus
                     ArretDesProcessus()
