@@ -253,7 +253,7 @@ Public Class frmPpl
     Private Sub NotifyIcon1_MouseClick(sender As Object, e As MouseEventArgs) Handles NotifyIcon1.MouseClick
         ' A left click, like a double click, restores the window. The right button is left to
         ' ContextMenuStrip1.
-        If e.Button.ToString = "Left" Then
+        If e.Button = MouseButtons.Left Then
             MyBase.Show()
             Me.NotifyIcon1.Visible = False
         End If
