@@ -295,16 +295,16 @@ Public Class frmPpl
             relance = "F"
         End If
         ' The file is overwritten, not appended to.
-        Dim flect As New System.IO.StreamWriter(fGardienIni)
+        Dim fecrit As New System.IO.StreamWriter(fGardienIni)
 
-        flect.WriteLine(lblDosslog.Text)
-        flect.WriteLine(lblfProcessus1.Text)
-        flect.WriteLine(lblfProcessus2.Text)
-        flect.WriteLine(lblfProcessus3.Text)
-        flect.WriteLine(relance)
+        fecrit.WriteLine(lblDosslog.Text)
+        fecrit.WriteLine(lblfProcessus1.Text)
+        fecrit.WriteLine(lblfProcessus2.Text)
+        fecrit.WriteLine(lblfProcessus3.Text)
+        fecrit.WriteLine(relance)
 
 
-        flect.Close()
+        fecrit.Close()
 
     End Sub
     Public Sub ChercherfProcessus(ByRef pr As String)
