@@ -533,7 +533,7 @@ Public Class frmPpl
         End If
     End Sub
     Public Function ProcessDoublon(ByVal NomProcess As String) As Boolean
-        Dim flag As Boolean = False
+        Dim doublon As Boolean = False
         Dim i As Integer = 0
         For Each p As Process In Process.GetProcesses()
             'comptabilise le nombre de process identiques
@@ -543,11 +543,11 @@ Public Class frmPpl
             ' copy is running.
             If i > 1 Then
                 'supérieur à 1 --> doublon
-                flag = True
+                doublon = True
                 Exit For
             End If
         Next
-        Return flag
+        Return doublon
 
     End Function
 
