@@ -263,7 +263,7 @@ Public Class frmPpl
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         ControleCnx()
     End Sub
-#Region "A"
+#Region "Traitements"
     Public Sub ChargeFichierIni()
         '    ' charge le fichier  Gardien.ini
 
